@@ -12,16 +12,23 @@ Public Class MainWindowTests
         window.Close()
     End Sub
 
+    ' Calls run, which waits in a message loop, and whileOpen from a timer while it waits.
+    Private Shared Sub RunAndThen(ByVal run As Action, ByVal whileOpen As Action)
+        Dim timer As New Timer With {.Interval = 200, .Enabled = True}
+        AddHandler timer.Tick, Sub()
+                                   timer.Stop()
+                                   whileOpen()
+                               End Sub
+        run()
+    End Sub
+
     <Fact>
     Public Sub StartOpensTheMainWindow()
-        Dim closer As New Timer With {.Interval = 200, .Enabled = True}
         Dim started As frmMainGraph = Nothing
-        AddHandler closer.Tick, Sub()
-                                    closer.Stop()
-                                    started = MainForm
-                                    MainForm.Close()
-                                End Sub
-        Program.Main()
+        RunAndThen(AddressOf Program.Main, Sub()
+                                               started = MainForm
+                                               MainForm.Close()
+                                           End Sub)
         Assert.NotSame(window, started)
         Assert.Equal("Graphs", started.TreeView1.Nodes(0).Text)
         Assert.Contains("Absolute Value", started.lstGlossary.Items.Cast(Of String))
@@ -72,15 +79,12 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub LoadGraphOptionsOpensTheGraphPage()
-        Dim closer As New Timer With {.Interval = 200, .Enabled = True}
         Dim page As Integer = -1
-        AddHandler closer.Tick, Sub()
-                                    closer.Stop()
-                                    Dim options As frmOptions = Application.OpenForms.OfType(Of frmOptions).Single()
-                                    page = options.TabControl1.SelectedIndex
-                                    options.Close()
-                                End Sub
-        LoadGraphOptions()
+        RunAndThen(AddressOf LoadGraphOptions, Sub()
+                                                   Dim options As frmOptions = Application.OpenForms.OfType(Of frmOptions).Single()
+                                                   page = options.TabControl1.SelectedIndex
+                                                   options.Close()
+                                               End Sub)
         Assert.Equal(2, page)
     End Sub
 End Class
